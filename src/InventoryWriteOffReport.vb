@@ -1,0 +1,9 @@
+Public Class InventoryWriteOffReport
+    Private Sub rcbi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        ' Renders repbi.rdlc from the bound dataset; without this call the viewer stays blank.
+        Me.ReportViewer1.RefreshReport()
+    End Sub
+
+
+End Class
