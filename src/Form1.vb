@@ -351,18 +351,18 @@ Public Class Form1
     End Sub
 
     Private Sub FaltantesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FaltantesToolStripMenuItem.Click
-        cfap.MdiParent = Me
-        cfap.Show()
+        ShortageForm.MdiParent = Me
+        ShortageForm.Show()
     End Sub
 
     Private Sub ExistenciasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExistenciasToolStripMenuItem.Click
-        cep.MdiParent = Me
-        cep.Show()
+        ProductStockForm.MdiParent = Me
+        ProductStockForm.Show()
     End Sub
 
     Private Sub BajasToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BajasToolStripMenuItem1.Click
-        cbi.MdiParent = Me
-        cbi.Show()
+        InventoryWriteOffQueryForm.MdiParent = Me
+        InventoryWriteOffQueryForm.Show()
     End Sub
 
 

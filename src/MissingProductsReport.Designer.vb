@@ -25,7 +25,7 @@ Partial Class MissingProductsReport
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MissingProductsReport))
         Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
-        Me.cfp = New Global.MissingProductsDataSet()
+        Me.cfp = New MissingProductsDataSet()
         Me.consultaBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.logotipoBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         CType(Me.cfp, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -74,6 +74,6 @@ Partial Class MissingProductsReport
     End Sub
     Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
     Friend WithEvents consultaBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents cfp As Global.MissingProductsDataSet
+    Friend WithEvents cfp As MissingProductsDataSet
     Friend WithEvents logotipoBindingSource As System.Windows.Forms.BindingSource
 End Class

@@ -25,7 +25,7 @@ Partial Class ProductStockReport
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ProductStockReport))
         Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer()
-        Me.dsep = New Global.ProductStockDataSet()
+        Me.dsep = New ProductStockDataSet()
         Me.consultaBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.logotipoBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         CType(Me.dsep, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -74,6 +74,6 @@ Partial Class ProductStockReport
     End Sub
     Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
     Friend WithEvents consultaBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents dsep As Global.ProductStockDataSet
+    Friend WithEvents dsep As ProductStockDataSet
     Friend WithEvents logotipoBindingSource As System.Windows.Forms.BindingSource
 End Class

@@ -1,0 +1,2 @@
+Public Class aarticulos
+End Class

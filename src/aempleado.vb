@@ -1,0 +1,2 @@
+Public Class aempleado
+End Class

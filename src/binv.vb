@@ -1,0 +1,2 @@
+Public Class binv
+End Class

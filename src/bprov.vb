@@ -1,0 +1,2 @@
+Public Class bprov
+End Class

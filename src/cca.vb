@@ -1,0 +1,2 @@
+Public Class cca
+End Class

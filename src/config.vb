@@ -1,0 +1,2 @@
+Public Class config
+End Class

@@ -1,0 +1,2 @@
+Public Class venta
+End Class
