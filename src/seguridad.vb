@@ -101,13 +101,6 @@ Public Class seguridad
 
                     Form1.MenuStrip1.Enabled = True
                     Form1.ConfiguracionToolStripMenuItem.Enabled = False
-                    Form1.CatalogoToolStripMenuItem.Enabled = True
-                    Form1.CajaToolStripMenuItem.Enabled = True
-                    Form1.ConsultasToolStripMenuItem.Enabled = True
-                    Form1.VentasToolStripMenuItem.Enabled = True
-                    Form1.CorteDeCajaToolStripMenuItem.Enabled = True
-                    Form1.InventariosToolStripMenuItem.Enabled = True
-                    Form1.ToolStrip1.Enabled = True
                     Form1.Text = "LanvoVel - Punto de Venta - Version (1.0) Bienvenido Usuario " & Form1.mnomem & "  ( " & Form1.permiso & " )"
                     cajai.Show()
                     Me.Close()
@@ -116,12 +109,6 @@ Public Class seguridad
                     If Form1.permiso = "USUARIO" Then
 
                         Form1.MenuStrip1.Enabled = True
-                        Form1.CatalogoToolStripMenuItem.Enabled = True
-                        Form1.CajaToolStripMenuItem.Enabled = True
-                        Form1.ConsultasToolStripMenuItem.Enabled = True
-                        Form1.VentasToolStripMenuItem.Enabled = True
-                        Form1.CorteDeCajaToolStripMenuItem.Enabled = True
-                        Form1.InventariosToolStripMenuItem.Enabled = True
                         Form1.Text = "LanvoVel - Punto de Venta - Version (1.0) Bienvenido Usuario " & Form1.mnomem & "  ( " & Form1.permiso & " )"
                         Form1.ConfiguracionToolStripMenuItem.Enabled = False
                         Form1.EmpleadosToolStripMenuItem.Enabled = False

@@ -50,17 +50,12 @@ Public Class EmpleadoTests
         Assert.That(Consultar("SELECT nempleado FROM empleados WHERE idemp = 'PEPE'").Rows(0)(0), [Is].EqualTo(8L))
     End Sub
 
-    <TestCase("SUPER USUARIO", True, True)>
-    <TestCase("ADMINISTRADOR", False, True)>
-    <TestCase("USUARIO", False, False)>
-    Public Sub ElPermisoDesbloqueaSusMenusYAbreLaCaja(permiso As String, configuracion As Boolean, empleados As Boolean)
+    <TestCase("SUPER USUARIO", True, True, True)>
+    <TestCase("ADMINISTRADOR", False, True, False)>
+    <TestCase("USUARIO", False, False, True)>
+    Public Sub ElPermisoDesbloqueaSusMenusYAbreLaCaja(permiso As String, configuracion As Boolean, empleados As Boolean, barra As Boolean)
         Ejecutar("INSERT INTO empleados VALUES (3, 'ANA', 'clave1', 'Ana Ruiz', '" & permiso & "')")
         Dim p = Formas.Form1
-        ' The lockout that Form1_Load leaves when the licence key is missing or fails.
-        For Each menu In {p.CatalogoToolStripMenuItem, p.CajaToolStripMenuItem, p.ConsultasToolStripMenuItem, p.VentasToolStripMenuItem,
-                          p.CorteDeCajaToolStripMenuItem, p.InventariosToolStripMenuItem, p.ConfiguracionToolStripMenuItem}
-            menu.Enabled = False
-        Next
         Dim s = Formas.seguridad
         s.Show()
         s.TextBox1.Text = "ANA"
@@ -72,7 +67,7 @@ Public Class EmpleadoTests
                           p.CorteDeCajaToolStripMenuItem, p.InventariosToolStripMenuItem, p.SalirToolStripMenuItem}
             Assert.That(menu.Enabled, [Is].True, menu.Text)
         Next
-        Assert.That(p.ToolStrip1.Enabled, [Is].True)
+        Assert.That(p.ToolStrip1.Enabled, [Is].EqualTo(barra))
         Assert.That(p.ConfiguracionToolStripMenuItem.Enabled, [Is].EqualTo(configuracion))
         Assert.That(p.EmpleadosToolStripMenuItem.Enabled, [Is].EqualTo(empleados))
         Assert.That(p.Text, Does.Contain("Bienvenido Usuario Ana Ruiz"))

@@ -7,7 +7,7 @@ pgrep -x cupsd > /dev/null || cupsd
 lpstat -p PDF > /dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
 consola="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tools/nunit3-console.exe"
 set +e
-LANG=es_MX.UTF-8 xvfb-run -a -s "-screen 0 1280x900x24" mono "$consola" bin/Debug/tests.dll --noresult "$@" | tee /tmp/nunit.out
+LANG=es_MX.UTF-8 xvfb-run -a -s "-screen 0 1280x900x24" mono "$consola" bin/Debug/tests.dll --noresult "$@" | tee "${TMPDIR:-/tmp}/nunit.$$.out"
 estado=${PIPESTATUS[0]}
-sed -n 's/^ *Test Count: [0-9]*, Passed: \([0-9]*\), Failed: \([0-9]*\).*/\1 passed, \2 failed/p' /tmp/nunit.out
+sed -n 's/^ *Test Count: [0-9]*, Passed: \([0-9]*\), Failed: \([0-9]*\).*/\1 passed, \2 failed/p' "${TMPDIR:-/tmp}/nunit.$$.out"
 exit $estado
