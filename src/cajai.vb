@@ -247,7 +247,7 @@ Public Class cajai
 
     Private Sub ComboBox1_Validating(sender As Object, e As CancelEventArgs) Handles ComboBox1.Validating
 
-        If ComboBox1.Text <> "" Then
+        If ComboBox1.Text.Trim <> "" Then
 
             denom = ComboBox1.Text
 

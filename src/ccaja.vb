@@ -232,11 +232,10 @@ Public Class ccaja
 
     Private Sub ComboBox1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ComboBox1.Validating
 
-        If ComboBox1.Text <> "" Then
+        If ComboBox1.Text.Trim <> "" Then
             denom = ComboBox1.Text
 
-            ' Coins go up to 10 and bills start at 20. A denomination of 1000 matches no case, so
-            ' ComboBox2 keeps whatever text it had.
+            ' Coins go up to 10 and bills start at 20.
             Select Case denom
                 Case 0.5D
                     ComboBox2.Text = "Moneda"
@@ -258,7 +257,7 @@ Public Class ccaja
                     ComboBox2.Text = "Billete"
                 Case 200
                     ComboBox2.Text = "Billete"
-                Case 500
+                Case 500, 1000
                     ComboBox2.Text = "Billete"
 
             End Select
@@ -294,7 +293,7 @@ Public Class ccaja
                     ComboBox2.Text = "Billete"
                 Case 200
                     ComboBox2.Text = "Billete"
-                Case 500
+                Case 500, 1000
                     ComboBox2.Text = "Billete"
 
             End Select

@@ -112,7 +112,7 @@ Public Class scaja
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        TextBox1.Clear()
+        TextBox1.Text = Date.Now.ToShortDateString
         TextBox2.Clear()
         TextBox3.Clear()
         TextBox4.Clear()
