@@ -25,6 +25,8 @@ Public Class ProductStockForm
         adapbpd = New SQLiteDataAdapter(combpd)
         regbpd = New DataSet
         adapbpd.Fill(regbpd, "prod")
+        ' Unbound first: Mono throws when the grid is rebound straight to a new DataSet (2nd keystroke).
+        DataGridView1.DataSource = Nothing
         DataGridView1.DataSource = regbpd
         DataGridView1.DataMember = "prod"
         DataGridView1.Columns(0).HeaderText = "Id Producto"
