@@ -15,7 +15,8 @@ Namespace Global.System.Management
                 Array.Sort(discos)
                 For Each disco As String In discos
                     Dim nombre As String = Path.GetFileName(disco)
-                    If nombre.StartsWith("loop") Or nombre.StartsWith("zram") Or nombre.StartsWith("ram") Then Continue For
+                    ' Virtual devices (loop, zram, ram, dm, md) have no device link; sr is an optical drive.
+                    If Not Directory.Exists(disco & "/device") Or nombre.StartsWith("sr") Then Continue For
                     For Each archivo As String In {disco & "/serial", disco & "/device/serial"}
                         If File.Exists(archivo) Then serial = File.ReadAllText(archivo).Trim()
                         If serial <> "" Then Exit For
