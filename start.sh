@@ -10,4 +10,5 @@ cd run
 [ -f 'C:\lanvovel\backup\al200517.lsc' ] || : > 'C:\lanvovel\backup\al200517.lsc'
 pgrep -x cupsd > /dev/null || cupsd
 lpstat -p PDF > /dev/null 2>&1 || lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
+mkdir -p ~/Desktop
 LANG=es_MX.UTF-8 mono ../src/bin/Debug/ventasbasic.exe
