@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports System.Diagnostics
 Imports System.Reflection
 Imports System.Threading
 
@@ -38,6 +39,27 @@ Friend Module Ayuda
             comando.ExecuteNonQuery()
         End Using
     End Sub
+    ''' <summary>
+    ''' Text of the PDFs that the PDF queue wrote into ~/PDF since desde, waiting up to 20 s until it
+    ''' holds contiene.
+    ''' </summary>
+    Public Function Impreso(desde As DateTime, contiene As String) As String
+        Dim texto = ""
+        Dim carpetaPdf = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        For intento = 1 To 100
+            texto = ""
+            If Directory.Exists(carpetaPdf) Then
+                For Each pdf In New DirectoryInfo(carpetaPdf).GetFiles("*.pdf").Where(Function(f) f.LastWriteTimeUtc >= desde)
+                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    texto &= p.StandardOutput.ReadToEnd()
+                    p.WaitForExit()
+                Next
+            End If
+            If texto.Contains(contiene) Then Exit For
+            Thread.Sleep(200)
+        Next
+        Return texto
+    End Function
 End Module
 
 ''' <summary>

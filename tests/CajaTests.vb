@@ -22,19 +22,6 @@ Public Class CajaTests
         Salir(forma.Controls("TextBox3"))
     End Sub
 
-    Private Function Pdfs() As String()
-        Dim carpetaPdf = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Return If(Directory.Exists(carpetaPdf), Directory.GetFiles(carpetaPdf, "*.pdf"), New String() {})
-    End Function
-
-    Private Sub EsperarPdfNuevo(antes As String())
-        Dim limite = Date.Now.AddSeconds(20)
-        Do Until Pdfs().Except(antes).Any() OrElse Date.Now > limite
-            Threading.Thread.Sleep(200)
-        Loop
-        Assert.That(Pdfs().Except(antes), [Is].Not.Empty, "no salio el ticket en PDF")
-    End Sub
-
     Private Function Filas(sql As String) As String()
         Return Consultar(sql).Rows.Cast(Of DataRow).Select(Function(r) String.Join(";", r.ItemArray)).ToArray()
     End Function
@@ -59,7 +46,7 @@ Public Class CajaTests
         f.Button2.PerformClick()
         Assert.That(f.DataGridView1.Rows.Count, [Is].EqualTo(2))
         Assert.That(f.ComboBox1.Items, Has.Member(100D))
-        Dim antes = Pdfs()
+        Dim desde = DateTime.UtcNow.AddSeconds(-1)
         f.Button3.PerformClick()
         Assert.That(Mensajes, Does.Contain("Se Guardo Exitosamente"))
         Assert.That(Filas("SELECT fidc, fecha, incaja, fincaja, status, idemp FROM caja"), [Is].EqualTo({"1;" & hoy & ";1002;0;Pendiente;ADMIN"}))
@@ -68,7 +55,7 @@ Public Class CajaTests
         Assert.That(f.TextBox2.Text, [Is].EqualTo("1"))
         Assert.That(f.Button3.Enabled Or f.ComboBox1.Enabled, [Is].False)
         Assert.That(f.Button4.Enabled, [Is].True)
-        EsperarPdfNuevo(antes)
+        Assert.That(Impreso(desde, "Corte De Caja Inicial"), Does.Contain("Corte De Caja Inicial"), "no salio el ticket en PDF")
 
         ' Closing the form validates the emptied denomination box; the program must stay up.
         f.Close()
@@ -128,14 +115,14 @@ Public Class CajaTests
         Contar(c, "1000", "2")
         Contar(c, "20", "5")
         Assert.That(c.TextBox7.Text, [Is].EqualTo("$2,100.00"))
-        Dim antes = Pdfs()
+        Dim desde = DateTime.UtcNow.AddSeconds(-1)
         c.Button3.PerformClick()
         Assert.That(Mensajes, Does.Contain("Operacion Exitosa"))
         Assert.That(Filas("SELECT fidc, incaja, fincaja, totalv, tscaja, status FROM caja"), [Is].EqualTo({"1;500;2100;1160;120.5;Cerrada"}))
         Assert.That(Filas("SELECT * FROM dinero"), [Is].EqualTo({"1;500;1;Billete", "1;1000;2;Billete", "1;20;5;Billete"}))
         Assert.That(menu.mcs, [Is].EqualTo(0))
         Assert.That(c.Button3.Enabled, [Is].False)
-        EsperarPdfNuevo(antes)
+        Assert.That(Impreso(desde, "Cierre De Caja"), Does.Contain("Cierre De Caja"), "no salio el ticket en PDF")
         c.Close()
         Assert.That(menu.IsDisposed, [Is].False)
     End Sub

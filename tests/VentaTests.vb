@@ -1,6 +1,3 @@
-Imports System.Diagnostics
-Imports System.Threading
-
 Public Class VentaTests
     Inherits PruebaBase
 
@@ -28,24 +25,6 @@ Public Class VentaTests
         Assert.That(Formas.venta.TextBox12.Text, [Is].EqualTo(FormatCurrency(subtotal + iva)))
     End Sub
 
-    ''' <summary>Text of the PDFs the printer wrote since desde (the PDF queue writes into ~/PDF).</summary>
-    Private Function Impreso(desde As DateTime) As String
-        Dim texto = ""
-        Dim carpetaPdf = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
-        For intento = 1 To 50
-            If Directory.Exists(carpetaPdf) Then
-                For Each pdf In New DirectoryInfo(carpetaPdf).GetFiles("*.pdf").Where(Function(f) f.LastWriteTimeUtc >= desde)
-                    Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                    texto &= p.StandardOutput.ReadToEnd()
-                    p.WaitForExit()
-                Next
-            End If
-            If texto.Contains("Refresco") Then Exit For
-            Thread.Sleep(200)
-        Next
-        Return texto
-    End Function
-
     <Test>
     Public Sub VentaSeGuardaBajaExistenciasImprimeYLaCuentaElCierre()
         Ejecutar("INSERT INTO caja (fidc,fecha,incaja,fincaja,status,idemp) VALUES (1,'" & Date.Today.ToString("yyyy-MM-dd") & "',100,0,'Pendiente','ADMIN')")
@@ -66,7 +45,7 @@ Public Class VentaTests
         Assert.That(fila("idemp"), [Is].EqualTo("ADMIN"))
         Assert.That({CDec(fila("subtotal")), CDec(fila("iva")), CDec(fila("total"))}, [Is].EqualTo({81D, 4.8D, 85.8D}))
         Assert.That(Consultar("SELECT existencia FROM prod ORDER BY nprod").Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))), [Is].EqualTo({47D, 18D}))
-        Dim ticket = Impreso(desde)
+        Dim ticket = Impreso(desde, "Refresco")
         Assert.That(ticket, Does.Contain("Refresco").And.Contain("Tortilla").And.Contain("$85.80").And.Contain("ADMIN"))
         ' Cleared for the next sale, which gets ticket 2.
         Assert.That(Formas.venta.DataGridView1.Rows.Count, [Is].EqualTo(0))
