@@ -18,9 +18,6 @@ Public Class InventoryWriteOffQueryForm
 
         fechap2 = DateTime.Now.ToShortDateString()
         DateTimePicker2.Value = CDate(fechap2)
-        ' MaxDate keeps both dates from going past today.
-        DateTimePicker2.MaxDate = Date.Today
-        DateTimePicker1.MaxDate = Date.Today
     End Sub
 
     Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
@@ -38,6 +35,9 @@ Public Class InventoryWriteOffQueryForm
     ''' Leaving the start date locks it and opens the end date, so the dates are picked in order.
     ''' </summary>
     Private Sub DateTimePicker1_Leave(sender As Object, e As EventArgs) Handles DateTimePicker1.Leave
+        ' Under Mono, showing or first clicking the form raises Leave while the picker is still the
+        ' active control: only a move to another control counts.
+        If ActiveControl Is DateTimePicker1 Then Exit Sub
         DateTimePicker2.Enabled = True
         DateTimePicker1.Enabled = False
     End Sub
@@ -46,6 +46,7 @@ Public Class InventoryWriteOffQueryForm
     ''' Query and print stay disabled until both dates have been picked.
     ''' </summary>
     Private Sub DateTimePicker2_Leave(sender As Object, e As EventArgs) Handles DateTimePicker2.Leave
+        If ActiveControl Is DateTimePicker2 Then Exit Sub
         DateTimePicker2.Enabled = False
         Button1.Enabled = True
         Button2.Enabled = True
@@ -103,8 +104,7 @@ Public Class InventoryWriteOffQueryForm
                 comando2.Parameters.AddWithValue("@idprod", idprod)
                 Dim dato2 = comando2.ExecuteReader()
 
-                ' When no product matches, descr is not reset, so the row keeps whatever descr
-                ' held before.
+                ' When no product matches, the row gets an empty descr.
                 If dato2.Read() Then
                     dato2.Close()
 
@@ -117,6 +117,7 @@ Public Class InventoryWriteOffQueryForm
                     descr = CStr(ds3.Tables("prod").Rows(consulta2).Item("descr"))
                 Else
                     dato2.Close()
+                    descr = ""
                 End If
 
                 Dim registrosprod As DataRow

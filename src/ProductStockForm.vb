@@ -70,7 +70,7 @@ Public Class ProductStockForm
         Dim fechaakformato As String
         fechaakformato = System.DateTime.Now.ToShortDateString
         ' Slashes become underscores because the display name is offered as the export file name.
-        timbre = "CONSULTA DE FALTANTES " + Replace(fechaakformato, "/", "_")
+        timbre = "CONSULTA DE EXISTENCIAS " + Replace(fechaakformato, "/", "_")
         bsam.ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
         bsam.ReportViewer1.LocalReport.EnableExternalImages = True
         bsam.ReportViewer1.LocalReport.DataSources.Add(sd)

@@ -15,8 +15,6 @@ Public Class cca
         DateTimePicker1.Value = fechap
         fechap2 = Date.Now.ToShortDateString
         DateTimePicker2.Value = fechap2
-        DateTimePicker2.MaxDate = Date.Today
-        DateTimePicker1.MaxDate = Date.Today
     End Sub
     Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
         mfecha = Format(DateTimePicker1.Value, "yyyy-MM-dd")
@@ -31,10 +29,14 @@ Public Class cca
     ''' and leaving the end picker turns on Consultar and Imprimir.
     ''' </summary>
     Private Sub DateTimePicker1_Leave(sender As Object, e As EventArgs) Handles DateTimePicker1.Leave
+        ' Under Mono, showing or first clicking the form raises Leave while the picker is still the
+        ' active control: only a move to another control counts.
+        If ActiveControl Is DateTimePicker1 Then Exit Sub
         DateTimePicker2.Enabled = True
         DateTimePicker1.Enabled = False
     End Sub
     Private Sub DateTimePicker2_Leave(sender As Object, e As EventArgs) Handles DateTimePicker2.Leave
+        If ActiveControl Is DateTimePicker2 Then Exit Sub
         DateTimePicker2.Enabled = False
         Button1.Enabled = True
         Button2.Enabled = True

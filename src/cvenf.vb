@@ -15,9 +15,6 @@ Public Class cvenf
         DateTimePicker1.Value = fechap
         fechap2 = Date.Now.ToShortDateString
         DateTimePicker2.Value = fechap2
-        ' Capping both pickers at today keeps future dates out of the range.
-        DateTimePicker2.MaxDate = Date.Today
-        DateTimePicker1.MaxDate = Date.Today
     End Sub
     Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
         ' yyyy-MM-dd text sorts in date order, so BETWEEN on these strings selects the whole day
@@ -33,6 +30,9 @@ Public Class cvenf
     ''' The range is entered in steps. Leaving the start picker locks it and opens the end picker.
     ''' </summary>
     Private Sub DateTimePicker1_Leave(sender As Object, e As EventArgs) Handles DateTimePicker1.Leave
+        ' Under Mono, showing or first clicking the form raises Leave while the picker is still the
+        ' active control: only a move to another control counts.
+        If ActiveControl Is DateTimePicker1 Then Exit Sub
         DateTimePicker2.Enabled = True
         DateTimePicker1.Enabled = False
     End Sub
@@ -40,6 +40,7 @@ Public Class cvenf
     ''' Leaving the end picker is the only place that turns on Consultar and Imprimir.
     ''' </summary>
     Private Sub DateTimePicker2_Leave(sender As Object, e As EventArgs) Handles DateTimePicker2.Leave
+        If ActiveControl Is DateTimePicker2 Then Exit Sub
         DateTimePicker2.Enabled = False
         Button1.Enabled = True
         Button2.Enabled = True

@@ -103,6 +103,15 @@ Public Class ReportesTests
     End Sub
 
     <Test>
+    Public Sub BajasDeUnProductoBorradoNoTomanLaDescripcionDeOtro()
+        Ejecutar("INSERT INTO prod (idprod,descr) VALUES ('P1','CLAVO')")
+        Ejecutar("INSERT INTO binv VALUES (1,'" & Dia(-2) & "','P1',3,'ROTO','ANA'), (2,'" & Dia(-1) & "','P9',1,'CADUCO','LUIS')")
+        Dim f = Formas.InventoryWriteOffQueryForm
+        PedirRango(f, -2, -1)
+        Assert.That(Filas(f.DataGridView1), [Is].EqualTo({"1|" & Dia(-2) & "|P1|CLAVO|3|ROTO|ANA", "2|" & Dia(-1) & "|P9||1|CADUCO|LUIS"}))
+    End Sub
+
+    <Test>
     Public Sub CortePorFechaListaCerradasYPendientesEImprime()
         Formas.Form1.mlogo = "logo.png"
         Ejecutar("INSERT INTO caja VALUES (1,'" & Dia(-20) & "',100,100,0,0,'Cerrada','ANA'), (2,'" & Dia(-7) & "',500,1450.5,1000.5,50,'Cerrada','ANA'), " &
