@@ -9,8 +9,8 @@ Imports System.Drawing.Printing
 ''' </summary>
 Public Class cajai
     ''' <summary>
-    ''' These fields are shared between handlers. denom and total hold the row last added or
-    ''' clicked, and Button2 subtracts exactly those values.
+    ''' These fields are shared between handlers. denom and total hold the row last added, clicked
+    ''' or cancelled.
     ''' </summary>
     Dim denom As Decimal
     Dim cantidad As Integer
@@ -134,10 +134,14 @@ Public Class cajai
     End Sub
 
     ''' <summary>
-    ''' Undoes one counted row. Example: if saldo is 160 and the clicked row total is 60, saldo
-    ''' becomes 100. The denomination goes back into ComboBox1 so it can be counted again.
+    ''' Undoes the current (clicked) row. Example: if saldo is 160 and that row's total is 60, saldo
+    ''' becomes 100. The denomination goes back into ComboBox1 so it can be counted again. With no
+    ''' row left it does nothing.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        total = DataGridView1.CurrentRow.Cells(3).Value
+        denom = DataGridView1.CurrentRow.Cells(0).Value
         saldo -= total
         TextBox4.Text = saldo
         DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
@@ -145,7 +149,7 @@ Public Class cajai
     End Sub
 
     ''' <summary>
-    ''' Remembers the clicked row's total and denomination so that Button2 can remove them.
+    ''' The clicked row becomes the current row, the one that Button2 removes.
     ''' </summary>
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick 'ELIMIANR DENOM
         total = DataGridView1.Rows(e.RowIndex).Cells(3).Value
@@ -160,7 +164,7 @@ Public Class cajai
 
     ''' <summary>
     ''' Saves the header and then the details under the same folio. Afterwards only Button4
-    ''' (closing) stays enabled.
+    ''' (closing) stays enabled. If the header is not saved, nothing else is done.
     ''' </summary>
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click 'INSETA EL REGISTRO Y SUS DETALLES
         Dim query1 As String
@@ -207,6 +211,7 @@ Public Class cajai
             TextBox2.Text = (auci) 'GUARDA ID DE ENTRADA
         Catch ex As Exception
             MsgBox("Error 001", MsgBoxStyle.Exclamation, "Mensaje del Sistema")
+            Exit Sub
         End Try
 
         ' Each grid row becomes one dinero row keyed by auci. Load reads them back with that fidc.
@@ -230,7 +235,6 @@ Public Class cajai
             End Try
 
         Next
-        AddHandler PrintDocument1.PrintPage, AddressOf PrintDocument1_PrintPage
         ' The printer is the one whose name is kept in Form1.mnomim.
         PrintDocument1.PrinterSettings.PrinterName = Form1.mnomim
         PrintDocument1.Print()
@@ -247,7 +251,7 @@ Public Class cajai
 
     Private Sub ComboBox1_Validating(sender As Object, e As CancelEventArgs) Handles ComboBox1.Validating
 
-        If ComboBox1.Text.Trim <> "" Then
+        If IsNumeric(ComboBox1.Text) Then
 
             denom = ComboBox1.Text
 
@@ -326,11 +330,11 @@ Public Class cajai
 
     ''' <summary>
     ''' Adds one counted row when the quantity loses focus. Example: 50 × 4 gives 200, which is
-    ''' added to saldo. An empty quantity adds nothing.
+    ''' added to saldo. An empty quantity, or no denomination, adds nothing.
     ''' </summary>
     Private Sub TextBox3_Validating(sender As Object, e As CancelEventArgs) Handles TextBox3.Validating
 
-        If TextBox3.Text <> "" Then
+        If TextBox3.Text <> "" And IsNumeric(ComboBox1.Text) Then
             total = ComboBox1.Text * TextBox3.Text
             saldo += total
             TextBox4.Text = FormatCurrency(saldo)
@@ -417,6 +421,8 @@ Public Class cajai
 
 
         e.HasMorePages = False
+        fontitulo.Dispose()
+        FuenteNegrita.Dispose()
     End Sub
 
 End Class

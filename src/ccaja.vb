@@ -139,10 +139,13 @@ Public Class ccaja
         End If
     End Sub
     ''' <summary>
-    ''' This relies on total and denom having been set by the last cell click, and it removes the
-    ''' current row of the grid.
+    ''' Removes the current (clicked) row of the grid and takes its total off the balance. With no
+    ''' row left it does nothing.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        total = DataGridView1.CurrentRow.Cells(3).Value
+        denom = DataGridView1.CurrentRow.Cells(0).Value
         saldo = saldo - total
         TextBox7.Text = FormatCurrency(saldo)
         DataGridView1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
@@ -163,13 +166,12 @@ Public Class ccaja
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
-        ' The three saved totals are read back from the text boxes, not from saldo, totalv or
-        ' tscaja, so the displayed text is what gets stored.
-        fincaja = FormatNumber(TextBox7.Text)
-        tven = FormatNumber(TextBox6.Text)
-        tsacaja = FormatNumber(TextBox5.Text)
-
         Try
+            ' The three saved totals are read back from the text boxes, not from saldo, totalv or
+            ' tscaja, so the displayed text is what gets stored. An empty box fails the save.
+            fincaja = FormatNumber(TextBox7.Text)
+            tven = FormatNumber(TextBox6.Text)
+            tsacaja = FormatNumber(TextBox5.Text)
 
             ' Once the status is 'Cerrada', Load no longer finds this session as pending.
             Dim comando1 As New SQLiteCommand("UPDATE caja Set fincaja = @fincaja,totalv = @totalv,tscaja = @tscaja,status = 'Cerrada' WHERE fidc = @fidc ", Form1.conexion)
@@ -183,13 +185,13 @@ Public Class ccaja
 
         Catch ex As Exception
             MsgBox("ERROR 002")
-
+            Exit Sub
         End Try
 
 
         ' Each counted row is inserted on its own, so a failed insert shows "Error 015" and the
         ' loop goes on with the next row. The caja update above has already run by then, whether
-        ' these inserts succeed or fail.
+        ' these inserts succeed or fail; if that update failed, nothing below runs.
         For r = 0 To DataGridView1.Rows.Count - 1
             denom = DataGridView1.Rows(r).Cells(0).Value
             cantidad = DataGridView1.Rows(r).Cells(2).Value
@@ -214,7 +216,6 @@ Public Class ccaja
 
         Next
 
-        AddHandler PrintDocument1.PrintPage, AddressOf PrintDocument1_PrintPage
         PrintDocument1.PrinterSettings.PrinterName = Form1.mnomim
         PrintDocument1.Print()
 
@@ -232,7 +233,7 @@ Public Class ccaja
 
     Private Sub ComboBox1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ComboBox1.Validating
 
-        If ComboBox1.Text.Trim <> "" Then
+        If IsNumeric(ComboBox1.Text) Then
             denom = ComboBox1.Text
 
             ' Coins go up to 10 and bills start at 20.
@@ -264,7 +265,7 @@ Public Class ccaja
 
             TextBox3.Focus()
         Else
-            ' An empty denomination is replaced by 0.
+            ' An empty or non-numeric denomination is replaced by 0.
             ComboBox1.Text = 0
 
         End If
@@ -323,7 +324,8 @@ Public Class ccaja
     End Sub
 
     Private Sub TextBox3_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox3.Validating
-        If TextBox3.Text <> "" Then
+        ' No row is added while the denomination box is blank (as it is right after a row).
+        If TextBox3.Text <> "" And IsNumeric(ComboBox1.Text) Then
 
             ' Denomination times count, for example 200 × 3 = 600, which is added to the running
             ' closing balance.
@@ -398,6 +400,7 @@ Public Class ccaja
         Y = Y + 20
         e.Graphics.DrawString("LanvoVel", Letra, Brushes.Black, 1, Y)
         e.HasMorePages = False
-
+        Letra.Dispose()
+        Letra2.Dispose()
     End Sub
 End Class

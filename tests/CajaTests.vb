@@ -95,6 +95,62 @@ Public Class CajaTests
         Assert.That(Filas("SELECT * FROM scaja"), [Is].EqualTo({"1;" & hoy & ";Pago de flete;F-1;120.5;ADMIN", "2;" & hoy & ";Garrafon;T-9;30;ADMIN"}))
     End Sub
 
+    Private Function Forma(nombre As String) As Form
+        Return CType(GetType(ventasbasic.My.MyProject.MyForms).GetProperty(nombre).GetValue(Formas()), Form)
+    End Function
+
+    <TestCase("cajai", "TextBox4")>
+    <TestCase("ccaja", "TextBox7")>
+    Public Sub CancelarQuitaLaFilaActualConSuTotalYSinFilasNoHaceNada(nombre As String, saldo As String)
+        Dim f = Forma(nombre)
+        f.Show()
+        Contar(f, "100", "3")
+        Contar(f, "20", "5")
+        Dim rejilla = CType(f.Controls("DataGridView1"), DataGridView)
+        Dim cancelar = CType(f.Controls("Button2"), Button)
+        rejilla.CurrentCell = rejilla.Rows(0).Cells(0)
+        cancelar.PerformClick()
+        Assert.That(rejilla.Rows.Count, [Is].EqualTo(1))
+        Assert.That(CDec(f.Controls(saldo).Text), [Is].EqualTo(100D))
+        cancelar.PerformClick()
+        cancelar.PerformClick()
+        Assert.That(rejilla.Rows.Count, [Is].EqualTo(0))
+        Assert.That(CDec(f.Controls(saldo).Text), [Is].EqualTo(0D))
+        Assert.That(CType(f.Controls("ComboBox1"), ComboBox).Items, Has.Member(100D).And.Member(20D))
+    End Sub
+
+    <TestCase("cajai", "TextBox4")>
+    <TestCase("ccaja", "TextBox7")>
+    Public Sub UnaDenominacionNoNumericaOEnBlancoNoAgregaNiTumbaLaForma(nombre As String, saldo As String)
+        Dim f = Forma(nombre)
+        f.Show()
+        Contar(f, "100", "3")
+        ' The denomination box is blank after the row: a quantity typed now adds nothing.
+        f.Controls("TextBox3").Text = "2"
+        Salir(f.Controls("TextBox3"))
+        Dim combo = CType(f.Controls("ComboBox1"), ComboBox)
+        combo.Text = "cien"
+        Salir(combo)
+        Assert.That(combo.Text, [Is].EqualTo("0"))
+        Assert.That(CType(f.Controls("DataGridView1"), DataGridView).Rows.Count, [Is].EqualTo(1))
+        Assert.That(CDec(f.Controls(saldo).Text), [Is].EqualTo(300D))
+    End Sub
+
+    <Test>
+    Public Sub CorteInicialSinEncabezadoGuardadoNoGuardaElDineroNiAbreLaSesion()
+        Ejecutar("CREATE TRIGGER caja_llena BEFORE INSERT ON caja BEGIN SELECT RAISE(ABORT, 'disco lleno'); END")
+        Dim menu = Principal()
+        Dim f = Formas.cajai
+        f.MdiParent = menu
+        f.Show()
+        Contar(f, "100", "3")
+        f.Button3.PerformClick()
+        Assert.That(Mensajes, Does.Contain("Error 001"))
+        Assert.That(Consultar("SELECT * FROM dinero").Rows.Count, [Is].EqualTo(0))
+        Assert.That(menu.mcs, [Is].EqualTo(0))
+        Assert.That(f.Button3.Enabled, [Is].True)
+    End Sub
+
     Private Function AbrirCierre(menu As Form1) As ccaja
         Ejecutar("INSERT INTO caja (fidc, fecha, incaja, fincaja, status, idemp) VALUES (1, '" & hoy & "', 500, 0, 'Pendiente', 'ADMIN')")
         Ejecutar("INSERT INTO dinero VALUES (1, 500, 1, 'Billete')")
