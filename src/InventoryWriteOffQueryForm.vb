@@ -188,6 +188,7 @@ Public Class InventoryWriteOffQueryForm
 
         mreportes.ReportViewer1.Refresh()
         mreportes.ShowDialog()
+        mreportes.Dispose()
 
         ' Printing again needs a new pass through the end date picker.
         Button2.Enabled = False

@@ -78,6 +78,7 @@ Public Class ProductStockForm
         bsam.ReportViewer1.LocalReport.DisplayName = timbre
         bsam.ReportViewer1.Refresh()
         bsam.ShowDialog()
+        bsam.Dispose()
         ' ds keeps the rows added above, so printing is limited to once per form.
         Button1.Enabled = False
     End Sub

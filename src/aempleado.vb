@@ -2,6 +2,12 @@ Imports System.Data.SQLite
 
 Public Class aempleado
     ''' <summary>
+    ''' The contra value of the employee found, kept so that an edit that leaves the password box
+    ''' as it was stores it unchanged instead of hashing the hash.
+    ''' </summary>
+    Dim guardada As String
+
+    ''' <summary>
     ''' The lookup runs when focus leaves the Id empleado box after Buscar enables it. Either outcome
     ''' disables the box, so a repeated validation (Mono raises one on the next click) does nothing.
     ''' </summary>
@@ -24,7 +30,8 @@ Public Class aempleado
             Dim cuentas As Integer
             cuentas = (ds.Tables("empleados").Rows.Count) - 1
             TextBox1.Text = ds.Tables("empleados").Rows(cuentas).Item("nempleado")
-            TextBox3.Text = ds.Tables("empleados").Rows(cuentas).Item("contra")
+            guardada = ds.Tables("empleados").Rows(cuentas).Item("contra")
+            TextBox3.Text = guardada
             TextBox4.Text = ds.Tables("empleados").Rows(cuentas).Item("nombre")
             ComboBox1.Text = ds.Tables("empleados").Rows(cuentas).Item("permiso")
             MsgBox("El Empleado ya esta registrado", vbInformation, "Mensaje Del Sistema")
@@ -71,7 +78,7 @@ Public Class aempleado
             Dim cnn As New SQLiteCommand("INSERT INTO empleados (nempleado,idemp,contra,nombre,permiso)VALUES(@nempleado,@idemp,@contra,@nombre,@permiso)", Form1.conexion)
             cnn.Parameters.AddWithValue("@nempleado", cod)
             cnn.Parameters.AddWithValue("@idemp", TextBox2.Text)
-            cnn.Parameters.AddWithValue("@contra", TextBox3.Text)
+            cnn.Parameters.AddWithValue("@contra", seguridad.Cifrar(TextBox3.Text))
             cnn.Parameters.AddWithValue("@nombre", TextBox4.Text)
             cnn.Parameters.AddWithValue("@permiso", ComboBox1.Text)
             cnn.CommandType = CommandType.Text
@@ -94,7 +101,7 @@ Public Class aempleado
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Try
             Dim consulta As New SQLiteCommand("UPDATE empleados SET contra = @contra,nombre = @nombre,permiso = @permiso WHERE idemp = @idemp ", Form1.conexion)
-            consulta.Parameters.AddWithValue("@contra", TextBox3.Text)
+            consulta.Parameters.AddWithValue("@contra", If(TextBox3.Text = guardada, guardada, seguridad.Cifrar(TextBox3.Text)))
             consulta.Parameters.AddWithValue("@nombre", TextBox4.Text)
             consulta.Parameters.AddWithValue("@permiso", ComboBox1.Text)
             consulta.Parameters.AddWithValue("@idemp", TextBox2.Text)

@@ -7,7 +7,10 @@ Public Class aprov
         Dim datos As New SQLiteDataAdapter
         Dim ds As New DataSet
         ' Only when Form1.msw is 1 is the number taken from Form1.mnprov and looked up. Any other
-        ' value is treated as an unregistered supplier and opens the fields for entry.
+        ' value is treated as an unregistered supplier and opens the fields for entry. Either way
+        ' the box is then locked, and the validation Mono repeats each time the form is activated
+        ' again (after the message, for one) does nothing; else the message would never end.
+        If Not TextBox1.Enabled Then Exit Sub
         If Form1.msw = 1 Then
             TextBox1.Text = Form1.mnprov
             consulta = "SELECT * FROM prov WHERE fidp = @fidp "
@@ -29,6 +32,7 @@ Public Class aprov
                 TextBox3.Text = ds.Tables("prov").Rows(cuentas).Item("tel")
                 TextBox4.Text = ds.Tables("prov").Rows(cuentas).Item("contac")
                 TextBox5.Text = ds.Tables("prov").Rows(cuentas).Item("area")
+                TextBox1.Enabled = False
                 MsgBox("El Proveedor ya esta registrado", vbInformation, "Mensaje Del Sistema")
                 ' Edit and delete are enabled only after a record has been found.
                 Button2.Enabled = True
@@ -61,7 +65,7 @@ Public Class aprov
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim inicio, cod, i As Integer
+        Dim cod, i As Integer
         Dim consulta As String
         Dim datos As New SQLiteDataAdapter
         Dim ds As New DataSet
@@ -69,17 +73,15 @@ Public Class aprov
         datos = New SQLiteDataAdapter(consulta, Form1.conexion)
         ds = New DataSet
         datos.Fill(ds, "prov")
-        ' The new number is the fidp of the last row returned plus one. For example, if the last
-        ' row has fidp 7, the new supplier gets 8. The query has no ORDER BY, so this is the last
-        ' row read, not necessarily the largest number.
+        ' The new number is the largest fidp plus one. For example, if the largest is 7, the new
+        ' supplier gets 8, whatever order the rows are read in.
         i = (ds.Tables("prov").Rows.Count)
         ' With an empty table the first supplier gets 1, and TextBox1 is left unchanged in that
         ' case.
         If i = 0 Then
             cod = 1
         Else
-            inicio = (ds.Tables("prov").Rows.Count) - 1
-            cod = ds.Tables("prov").Rows(inicio).Item("fidp")
+            cod = ds.Tables("prov").Compute("MAX(fidp)", "")
             cod = cod + 1
             TextBox1.Text = cod
         End If
@@ -140,6 +142,9 @@ Public Class aprov
             TextBox4.Enabled = False
             TextBox5.Enabled = False
             Button1.Enabled = False
+            Button2.Enabled = False
+            Button3.Enabled = False
+            Button4.Enabled = False
             Button7.Enabled = True
             TextBox1.Clear()
             TextBox2.Clear()
@@ -168,6 +173,9 @@ Public Class aprov
             TextBox4.Enabled = False
             TextBox5.Enabled = False
             Button1.Enabled = False
+            Button2.Enabled = False
+            Button3.Enabled = False
+            Button4.Enabled = False
             Button7.Enabled = True
             TextBox1.Clear()
             TextBox2.Clear()
@@ -190,6 +198,9 @@ Public Class aprov
         TextBox4.Enabled = False
         TextBox5.Enabled = False
         Button1.Enabled = False
+        Button2.Enabled = False
+        Button3.Enabled = False
+        Button4.Enabled = False
         Button7.Enabled = True
         TextBox1.Clear()
         TextBox2.Clear()

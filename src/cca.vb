@@ -98,6 +98,7 @@ Public Class cca
         mf.ReportViewer1.LocalReport.DataSources.Add(reportf)
         mf.ReportViewer1.LocalReport.DisplayName = mtitulo
         mf.ShowDialog()
+        mf.Dispose()
         Button2.Enabled = False
     End Sub
 

@@ -133,6 +133,7 @@ Public Class cvenf
         mf.ReportViewer1.LocalReport.DisplayName = mtitulo
         mf.ReportViewer1.Refresh()
         mf.ShowDialog()
+        mf.Dispose()
         Button2.Enabled = False
 
     End Sub

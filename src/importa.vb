@@ -27,11 +27,15 @@ Public Class importa
                 osheet.Cells(i + 2, j + 1).value = DataGridView1(j, i).Value 'Los datos
             Next
         Next
-        obook.SaveAs(pth) 'Guarda el libro en la ruta seleccionada
-        osheet = Nothing 'borrar el objeto de la hoja
-        obook = Nothing ' borrar el objeto del libro
-        oexcel.Quit() 'salir
-        oexcel = Nothing 'borrar el objeto
+        ' Excel is quit even when saving fails.
+        Try
+            obook.SaveAs(pth) 'Guarda el libro en la ruta seleccionada
+        Finally
+            osheet = Nothing 'borrar el objeto de la hoja
+            obook = Nothing ' borrar el objeto del libro
+            oexcel.Quit() 'salir
+            oexcel = Nothing 'borrar el objeto
+        End Try
     End Sub
 
     Private Sub importa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -86,6 +90,15 @@ Public Class importa
     Dim munidad As String
     Dim mimp As Integer
     Dim mciva As String
+    ''' <summary>
+    ''' The value of a cell of DataGridView2; Nothing for a cell the sheet leaves empty (DBNull), so
+    ''' an empty number is taken as 0.
+    ''' </summary>
+    Private Function Celda(fila As Integer, columna As Integer) As Object
+        Dim valor As Object = Me.DataGridView2.Rows(fila).Cells(columna).Value
+        Return If(IsDBNull(valor), Nothing, valor)
+    End Function
+
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim archivo As String = ""
         Dim dialogs As New Windows.Forms.OpenFileDialog
@@ -96,9 +109,12 @@ Public Class importa
         If dialogs.ShowDialog = DialogResult.OK Then
             archivo = dialogs.FileName
         Else
+            Exit Sub
         End If
         Try
-            Dim cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + archivo + ";Extended Properties=""Excel 12.0;Xml;HDR=YES;IMEX=2"";"
+            ' An .xls workbook is read as Excel 8.0; Excel 12.0 Xml reads only the newer .xlsx.
+            Dim formato As String = If(LCase(IO.Path.GetExtension(archivo)) = ".xls", "Excel 8.0", "Excel 12.0;Xml")
+            Dim cadena As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + archivo + ";Extended Properties=""" + formato + ";HDR=YES;IMEX=2"";"
             '    //Conexión con el libro de Excel
             Dim cn As New System.Data.OleDb.OleDbConnection(cadena)
             '       //Recordset para tomar los datos de las filas de la primera hoja de Excel
@@ -116,20 +132,21 @@ Public Class importa
             cn.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
+            Exit Sub
         End Try
         ' Each row is matched by its id. Existing products are updated, and new ones are inserted
         ' with the next product number.
         For I As Integer = 0 To DataGridView2.Rows.Count - 1
-            midprod = Me.DataGridView2.Rows(I).Cells(0).Value
-            mdescr = Me.DataGridView2.Rows(I).Cells(1).Value
-            mclase = Me.DataGridView2.Rows(I).Cells(2).Value
-            mprecio = Me.DataGridView2.Rows(I).Cells(3).Value
-            exmin = Me.DataGridView2.Rows(I).Cells(4).Value
-            mexist = Me.DataGridView2.Rows(I).Cells(5).Value
-            exmax = Me.DataGridView2.Rows(I).Cells(6).Value
-            munidad = Me.DataGridView2.Rows(I).Cells(7).Value
-            mimp = Me.DataGridView2.Rows(I).Cells(8).Value
-            mciva = Me.DataGridView2.Rows(I).Cells(9).Value
+            midprod = Celda(I, 0)
+            mdescr = Celda(I, 1)
+            mclase = Celda(I, 2)
+            mprecio = Celda(I, 3)
+            exmin = Celda(I, 4)
+            mexist = Celda(I, 5)
+            exmax = Celda(I, 6)
+            munidad = Celda(I, 7)
+            mimp = Celda(I, 8)
+            mciva = Celda(I, 9)
             'Prueba si existe 
             Dim strsql1 As String
             Dim comandosqlite1 As New SQLiteCommand

@@ -29,6 +29,24 @@ Public Class seguridad
 
     Dim conta As Integer
 
+    ''' <summary>
+    ''' What empleados.contra keeps for a password: a random salt and the PBKDF2 hash of the password
+    ''' with it, both in base64 and joined by ":", so the table never holds the password itself.
+    ''' Given the value kept for an employee (guardada), its salt is used again, so the result
+    ''' equals guardada only for the same password.
+    ''' </summary>
+    Public Shared Function Cifrar(contra As String, Optional guardada As String = "") As String
+        Dim sal(15) As Byte
+        If guardada Like "*:*" Then
+            sal = Convert.FromBase64String(Split(guardada, ":")(0))
+        Else
+            Security.Cryptography.RandomNumberGenerator.Create().GetBytes(sal)
+        End If
+        Using derivada As New Security.Cryptography.Rfc2898DeriveBytes(contra, sal, 100000, Security.Cryptography.HashAlgorithmName.SHA256)
+            Return Convert.ToBase64String(sal) & ":" & Convert.ToBase64String(derivada.GetBytes(32))
+        End Using
+    End Function
+
     Public Sub verifica()
         If TextBox1.Text = "" Or TextBox2.Text = "" Then
             MsgBox("No Se Capturo Usuario Y Contraseña Por lo tanto se cerrara el sistema", MsgBoxStyle.Information, "Imformacion Del Sistema")
@@ -58,7 +76,10 @@ Public Class seguridad
 
         comando = New SQLiteCommand(sql, Form1.conexion)
         comando.Parameters.AddWithValue("@idemp", TextBox1.Text)
-        comando.Parameters.AddWithValue("@contra", TextBox2.Text)
+        ' The typed password is hashed with the salt kept for this user (see Cifrar).
+        Dim guardada As New SQLiteCommand("SELECT contra FROM empleados WHERE idemp = @idemp", Form1.conexion)
+        guardada.Parameters.AddWithValue("@idemp", TextBox1.Text)
+        comando.Parameters.AddWithValue("@contra", Cifrar(TextBox2.Text, Convert.ToString(guardada.ExecuteScalar())))
         Dim registro As SQLiteDataReader
 
         registro = comando.ExecuteReader()
@@ -145,7 +166,7 @@ Public Class seguridad
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
-        If TextBox1.Text = "" Then
+        If TextBox1.Text = "" Or TextBox2.Text <> "" Then
             Try
                 Form1.conexion.Close()
                 MsgBox("Cerrando y Desconectando el Sistema", MsgBoxStyle.Information, "Informacion Del Sistema")

@@ -4,7 +4,9 @@
 ' the sheet named in "Select * From [Hoja1$]" of the workbook given by "Data Source=", as HDR=YES
 ' reads it: the first row gives the column names (F1, F2, ... where blank), the rows below are the
 ' data. A column whose cells are all numbers is Double, any other String (a number in it as its
-' text); a blank cell is DBNull, a blank row is left out.
+' text); a blank cell is DBNull, a blank row is left out. As with the driver, Open refuses a workbook
+' whose format the Extended Properties don't name: "Excel 12.0 Xml" opens only .xlsx (a zip),
+' "Excel 8.0" only the older .xls.
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports NPOI.SS.UserModel
@@ -27,6 +29,12 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Open()
             If Not File.Exists(DataSource) Then Throw New FileNotFoundException("No se puede encontrar el archivo '" & DataSource & "'.", DataSource)
+            Dim cabecera(1) As Byte
+            Using archivo = File.OpenRead(DataSource)
+                archivo.Read(cabecera, 0, 2)
+            End Using
+            Dim zip = cabecera(0) = AscW("P"c) AndAlso cabecera(1) = AscW("K"c)
+            If zip <> (ConnectionString.IndexOf("Xml", StringComparison.OrdinalIgnoreCase) >= 0) Then Throw New InvalidOperationException("La tabla externa no tiene el formato esperado.")
             State = ConnectionState.Open
         End Sub
 

@@ -23,23 +23,29 @@ Public Class ArticulosTests
         Disparar(busqueda.DataGridView1, "OnCellContentClick", New DataGridViewCellEventArgs(1, 0))
         busqueda.Button1.PerformClick()
         Assert.That(busqueda.IsDisposed, [Is].True)
-        Salir(prov.TextBox1)
+        prov.SelectNextControl(prov.TextBox1, True, True, True, True) ' Tab out of the number box
         Assert.That(Mensajes, Does.Contain("El Proveedor ya esta registrado"))
         Assert.That({prov.TextBox1.Text, prov.TextBox2.Text, prov.TextBox3.Text, prov.TextBox4.Text, prov.TextBox5.Text},
                     [Is].EqualTo({"2", "Beta SA", "777", "Ana", "Ventas"}))
+        ' Mono validates the box again each time the form is activated (after the message, for one).
+        Salir(prov.TextBox1)
+        Assert.That(Mensajes.Where(Function(m) m = "El Proveedor ya esta registrado").Count, [Is].EqualTo(1))
         prov.Button2.PerformClick()
         prov.TextBox3.Text = "888"
         prov.Button3.PerformClick()
         Assert.That(Mensajes, Does.Contain("SE ACTUALIZO CORRECTAMENTE"))
         Assert.That(Consultar("SELECT tel FROM prov WHERE fidp = 2").Rows(0)(0), [Is].EqualTo("888"))
+        ' With the screen cleared, Editar, Actualizar and Eliminar wait for the next search.
+        Assert.That({prov.Button2.Enabled, prov.Button3.Enabled, prov.Button4.Enabled}, [Is].EqualTo({False, False, False}))
 
         busqueda = Buscar("")
         Assert.That(busqueda.DataGridView1.Rows.Count, [Is].EqualTo(2))
         Disparar(busqueda.DataGridView1, "OnCellContentClick", New DataGridViewCellEventArgs(1, 0))
         busqueda.Button1.PerformClick()
-        Salir(prov.TextBox1)
+        prov.SelectNextControl(prov.TextBox1, True, True, True, True)
         prov.Button4.PerformClick()
         Assert.That(Mensajes, Does.Contain("Registro Eliminado"))
+        Assert.That({prov.Button2.Enabled, prov.Button3.Enabled, prov.Button4.Enabled}, [Is].EqualTo({False, False, False}))
         Assert.That(Consultar("SELECT fidp FROM prov").Rows.Cast(Of DataRow).Select(Function(f) f(0)), [Is].EqualTo({2L}))
     End Sub
 

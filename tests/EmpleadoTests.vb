@@ -7,6 +7,14 @@ Public Class EmpleadoTests
         Salir(Formas.aempleado.TextBox2)
     End Sub
 
+    Private Sub Entrar(usuario As String, contra As String)
+        Dim s = Formas.seguridad
+        s.Show()
+        s.TextBox1.Text = usuario
+        s.TextBox2.Text = contra
+        s.Button1.PerformClick()
+    End Sub
+
     <Test>
     Public Sub AltaBusquedaEdicionYBajaDeUnEmpleado()
         Dim f = Formas.aempleado
@@ -20,12 +28,14 @@ Public Class EmpleadoTests
         f.Button1.PerformClick()
         Assert.That(Mensajes.Last(), [Is].EqualTo("Se Guardo Exitosamente"))
         Assert.That(f.TextBox2.Text & f.ComboBox1.Text, [Is].Empty)
+        ' The password is kept only as its salted hash.
         Dim fila = Consultar("SELECT * FROM empleados").Rows(0)
-        Assert.That(fila.ItemArray, [Is].EqualTo(New Object() {1L, "ANA", "clave1", "Ana Ruiz", "USUARIO"}))
+        Assert.That(fila.ItemArray, [Is].EqualTo(New Object() {1L, "ANA", fila("contra"), "Ana Ruiz", "USUARIO"}))
+        Assert.That(fila("contra"), Does.Not.Contain("clave1"))
 
         Buscar("ANA")
         Assert.That(Mensajes.Last(), [Is].EqualTo("El Empleado ya esta registrado"))
-        Assert.That({f.TextBox1.Text, f.TextBox3.Text, f.TextBox4.Text, f.ComboBox1.Text}, [Is].EqualTo({"1", "clave1", "Ana Ruiz", "USUARIO"}))
+        Assert.That({f.TextBox1.Text, f.TextBox3.Text, f.TextBox4.Text, f.ComboBox1.Text}, [Is].EqualTo({"1", fila("contra"), "Ana Ruiz", "USUARIO"}))
         Assert.That({f.TextBox2.Enabled, f.Button1.Enabled, f.Button2.Enabled, f.Button4.Enabled}, [Is].EqualTo({False, False, True, True}))
         f.Button2.PerformClick()
         f.TextBox4.Text = "Ana Ruiz Paz"
@@ -33,6 +43,9 @@ Public Class EmpleadoTests
         f.Button3.PerformClick()
         Assert.That(Mensajes.Last(), [Is].EqualTo("SE ACTUALIZO CORRECTAMENTE"))
         Assert.That(Consultar("SELECT nombre || '/' || permiso FROM empleados").Rows(0)(0), [Is].EqualTo("Ana Ruiz Paz/ADMINISTRADOR"))
+        ' The edit left the password as it was: it still opens the session.
+        Entrar("ANA", "clave1")
+        Assert.That(Formas.Form1.permiso, [Is].EqualTo("ADMINISTRADOR"))
 
         Buscar("ANA")
         f.Button4.PerformClick()
@@ -54,13 +67,10 @@ Public Class EmpleadoTests
     <TestCase("ADMINISTRADOR", False, True, False)>
     <TestCase("USUARIO", False, False, True)>
     Public Sub ElPermisoDesbloqueaSusMenusYAbreLaCaja(permiso As String, configuracion As Boolean, empleados As Boolean, barra As Boolean)
-        Ejecutar("INSERT INTO empleados VALUES (3, 'ANA', 'clave1', 'Ana Ruiz', '" & permiso & "')")
+        Ejecutar("INSERT INTO empleados VALUES (3, 'ANA', '" & seguridad.Cifrar("clave1") & "', 'Ana Ruiz', '" & permiso & "')")
         Dim p = Formas.Form1
         Dim s = Formas.seguridad
-        s.Show()
-        s.TextBox1.Text = "ANA"
-        s.TextBox2.Text = "clave1"
-        s.Button1.PerformClick()
+        Entrar("ANA", "clave1")
         Assert.That({p.permiso, CStr(p.mnempleado), p.mnomem, p.midemp}, [Is].EqualTo({permiso, "3", "Ana Ruiz", "ANA"}))
         Assert.That(Mensajes, [Is].EqualTo({"Iniciando sesion", "No hay opoeraciones de caja pendientes"}))
         For Each menu In {p.CatalogoToolStripMenuItem, p.CajaToolStripMenuItem, p.ConsultasToolStripMenuItem, p.VentasToolStripMenuItem,

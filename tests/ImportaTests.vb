@@ -59,11 +59,16 @@ Public Class ImportaTests
         Dim hoja = libro.CreateSheet("Hoja1")
         Dim filas = {New Object() {"Id Producto", "Descripcion", "Clase", "Precio", "Existmin", "Existencia", "Exismaxima", "Unidad", "Impuesto", "Aplica I.V.A"},
                      New Object() {"00123", "Refresco 1 l", "Bebidas", 18.5, 4, 25, 60, "PZA", 16, "SI"},
-                     New Object() {"0042", "Galletas", "Abarrotes", 9, 1, 12, 30, "PAQ", 16, "SI"}}
-        For f = 0 To 2
+                     New Object() {"0042", "Galletas", "Abarrotes", 9, 1, 12, 30, "PAQ", 16, "SI"},
+                     New Object() {"0077", "Sal", Nothing, Nothing, Nothing, Nothing, Nothing, "PZA", Nothing, "NO"}}
+        For f = 0 To 3
             Dim fila = hoja.CreateRow(f)
             For c = 0 To 9
-                If TypeOf filas(f)(c) Is String Then fila.CreateCell(c).SetCellValue(CStr(filas(f)(c))) Else fila.CreateCell(c).SetCellValue(CDbl(filas(f)(c)))
+                If TypeOf filas(f)(c) Is String Then
+                    fila.CreateCell(c).SetCellValue(CStr(filas(f)(c)))
+                ElseIf filas(f)(c) IsNot Nothing Then
+                    fila.CreateCell(c).SetCellValue(CDbl(filas(f)(c)))
+                End If
             Next
         Next
         Using archivo = File.Create(ruta)
@@ -74,10 +79,12 @@ Public Class ImportaTests
         ElegirArchivo(ruta)
         Formas.importa.Button2.PerformClick()
         Assert.That(Mensajes, [Is].EqualTo({"Operacion Exitosa"}))
-        Assert.That(Formas.importa.DataGridView2.Rows.Count, [Is].EqualTo(2))
+        Assert.That(Formas.importa.DataGridView2.Rows.Count, [Is].EqualTo(3))
+        ' Empty cells: an empty number is 0, an empty text stays empty.
         Assert.That(Productos(), [Is].EqualTo({"1|00123|Refresco 1 l|Bebidas|18.5|25|4|60|PZA|16|SI",
                                                "2|750100|Pan blanco|Panaderia|38|10|2|20|PZA|0|NO",
-                                               "3|0042|Galletas|Abarrotes|9|12|1|30|PAQ|16|SI"}))
+                                               "3|0042|Galletas|Abarrotes|9|12|1|30|PAQ|16|SI",
+                                               "4|0077|Sal||0|0|0|0|PZA|0|NO"}))
     End Sub
 
     <Test>
@@ -96,7 +103,7 @@ Public Class ImportaTests
     End Sub
 
     <Test>
-    Public Sub CancelarLosDialogosNoExportaNiImportaNada()
+    Public Sub CancelarLosDialogosOUnArchivoIlegibleNoExportaNiImportaNada()
         Articulos()
         Dim antes = Productos()
         Formas.importa.Show()
@@ -105,8 +112,12 @@ Public Class ImportaTests
         Assert.That(Directory.GetFiles(Carpeta, "*.xls*"), [Is].Empty)
         Formas.importa.TabControl1.SelectedIndex = 1
         Formas.importa.Button2.PerformClick()
-        Assert.That(Mensajes.Count, [Is].EqualTo(2))
-        Assert.That(Mensajes.Last(), [Is].EqualTo("Operacion Exitosa"))
+        Assert.That(Mensajes, [Is].Empty)
+        Dim roto = Path.Combine(Carpeta, "roto.xlsx")
+        File.WriteAllText(roto, "no es un libro")
+        ElegirArchivo(roto)
+        Formas.importa.Button2.PerformClick()
+        Assert.That(Mensajes, [Is].EqualTo({"La tabla externa no tiene el formato esperado."}))
         Assert.That(Productos(), [Is].EqualTo(antes))
     End Sub
 End Class
