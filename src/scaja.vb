@@ -90,6 +90,10 @@ Public Class scaja
     End Sub
 
     Private Sub TextBox3_Leave(sender As Object, e As EventArgs) Handles TextBox3.Leave
+        ' Under Mono, opening the form and closing each message raise Leave while the box is still
+        ' the active control: only a move to another control counts, else the message never ends.
+        ' Mono also moves focus on before Leave, so the Focus below takes it from TextBox4 again.
+        If ActiveControl Is TextBox3 Then Exit Sub
         If String.IsNullOrEmpty(TextBox3.Text) Then
             MsgBox("Este campo es Obligatorio")
             TextBox3.Focus()
@@ -99,6 +103,8 @@ Public Class scaja
     End Sub
 
     Private Sub TextBox4_Leave(sender As Object, e As EventArgs) Handles TextBox4.Leave
+        ' Going back to Motivo (as TextBox3_Leave sends it) leaves this box unchecked.
+        If ActiveControl Is TextBox4 Or ActiveControl Is TextBox3 Then Exit Sub
         If String.IsNullOrEmpty(TextBox4.Text) Then
             MsgBox("Este campo es Obligatorio")
             TextBox4.Focus()

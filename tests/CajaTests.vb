@@ -77,8 +77,13 @@ Public Class CajaTests
         Formas.Form1.midemp = "ADMIN"
         Dim s = Formas.scaja
         s.Show()
+        ' Mono raises Leave on the active box as the form opens and after each message: no message.
         Salir(s.TextBox3)
-        Assert.That(Mensajes, Does.Contain("Este campo es Obligatorio"))
+        Assert.That(Mensajes, [Is].Empty)
+        ' Tab out of the empty Motivo: one message, and the focus is back in it.
+        s.SelectNextControl(s.TextBox3, True, True, True, True)
+        Assert.That(Mensajes, [Is].EqualTo({"Este campo es Obligatorio"}))
+        Assert.That(s.ActiveControl, [Is].SameAs(s.TextBox3))
         s.TextBox3.Text = "Pago de flete"
         s.TextBox4.Text = "F-1"
         s.TextBox5.Text = "120.50"
