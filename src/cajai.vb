@@ -206,7 +206,7 @@ Public Class cajai
             cmd001.CommandType = CommandType.Text
             cmd001.ExecuteNonQuery()
 
-            MsgBox("Se Guardo Exitosamente", 64 + 0, "Mensaje del Sistema")
+            MsgBox("Se Guardo Exitosamente", MsgBoxStyle.Information, "Mensaje del Sistema")
             Form1.mfidc = auci
             TextBox2.Text = (auci) 'GUARDA ID DE ENTRADA
         Catch ex As Exception

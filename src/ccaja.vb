@@ -129,7 +129,7 @@ Public Class ccaja
 
         ' Backspace, digits and other control keys get through, and every other key is blocked.
         ' With MaxLength 5 the count is at most 99999.
-        If e.KeyChar = "" & Chr(8) & "" Then
+        If e.KeyChar = vbBack Then
             Exit Sub
         ElseIf Char.IsDigit(e.KeyChar) Then
             e.Handled = False
@@ -312,7 +312,7 @@ Public Class ccaja
     ''' add rows.
     ''' </summary>
     Private Sub ccaja_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

@@ -129,7 +129,7 @@ Public Class scaja
 
     Private Sub scaja_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Me.KeyPress
         ' Enter acts like Tab. KeyPreview lets the form see the key before the focused box does.
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = Chr(Keys.Enter) Then
             e.Handled = True
             SendKeys.Send("{TAB}")
         End If

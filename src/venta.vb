@@ -181,7 +181,7 @@ Public Class venta
             cmd001.Parameters.AddWithValue("@iva", tiva)
             cmd001.Parameters.AddWithValue("@total", subtotal + tiva)
             cmd001.ExecuteNonQuery()
-            MsgBox("Se Guardo Exitosamente", 64 + 0, "Mensaje del Sistema")
+            MsgBox("Se Guardo Exitosamente", MsgBoxStyle.Information, "Mensaje del Sistema")
         Catch ex As Exception
             MsgBox("Error 001", MsgBoxStyle.Exclamation, "Mensaje del Sistema")
             Exit Sub
