@@ -59,10 +59,6 @@ Public Class InventoryWriteOffQueryForm
         Dim da As SQLite.SQLiteDataAdapter
         Dim ds2 As DataSet
 
-        comando = New SQLite.SQLiteCommand
-        da = New SQLite.SQLiteDataAdapter
-        ds2 = New DataSet
-
         sql = "SELECT * FROM binv WHERE fecha BETWEEN @fechai AND @fechaf ORDER BY fidbi"
 
         comando = New SQLite.SQLiteCommand(sql, Form1.conexion)
@@ -78,7 +74,6 @@ Public Class InventoryWriteOffQueryForm
             ds2 = New DataSet
             da = New SQLite.SQLiteDataAdapter(comando)
             da.Fill(ds2, "binv")
-            Dim mconsulta As Integer = ds2.Tables("binv").Rows.Count - 1
 
             For a As Integer = 0 To ds2.Tables("binv").Rows.Count - 1
 
@@ -93,10 +88,6 @@ Public Class InventoryWriteOffQueryForm
                 Dim comando2 As SQLite.SQLiteCommand
                 Dim da2 As SQLite.SQLiteDataAdapter
                 Dim ds3 As DataSet
-
-                comando2 = New SQLite.SQLiteCommand
-                da2 = New SQLite.SQLiteDataAdapter
-                ds3 = New DataSet
 
                 sql2 = "SELECT * FROM prod WHERE idprod = @idprod"
 

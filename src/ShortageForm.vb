@@ -1,5 +1,4 @@
 Imports Microsoft.Reporting.WinForms
-Imports System.Data.SqlClient
 Imports System.Data.SQLite
 
 Public Class ShortageForm

@@ -82,7 +82,7 @@ Public Class binv
             comando.Parameters.AddWithValue("@idprod", TextBox3.Text)
             comando.Parameters.AddWithValue("@cant", CDec(TextBox6.Text))
             comando.Parameters.AddWithValue("@motivo", TextBox7.Text)
-            comando.Parameters.AddWithValue("@idemp", CStr(Form1.midemp))
+            comando.Parameters.AddWithValue("@idemp", Form1.midemp)
             comando.ExecuteNonQuery()
             Dim existencia As New SQLiteCommand("UPDATE prod SET existencia = existencia - @cant WHERE idprod = @idprod", Form1.conexion)
             existencia.Parameters.AddWithValue("@cant", CDec(TextBox6.Text))

@@ -28,7 +28,6 @@ Public Class cajai
 
     Private Sub cajai_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim query As String
-        Dim Cm = New SQLiteCommand
         Dim Da = New SQLiteDataAdapter
         Dim Ds As New DataSet
         Dim comand As SQLiteCommand
@@ -54,12 +53,10 @@ Public Class cajai
 
 
             Dim query1 As String
-            Dim Cm1 = New SQLiteCommand
             Dim Da1 = New SQLiteDataAdapter
             Dim Ds1 As New DataSet
             Dim comand1 As SQLiteCommand
             Dim reader1 As SQLiteDataReader
-            Dim dr1 As Integer
 
             query1 = "SELECT * FROM dinero WHERE fidc= @fidc"
             comand1 = New SQLiteCommand(query1, Form1.conexion)
@@ -70,7 +67,6 @@ Public Class cajai
                 Da1 = New SQLiteDataAdapter(comand1)
                 Ds1 = New DataSet
                 Da1.Fill(Ds1, "dinero")
-                dr1 = (Ds1.Tables("dinero").Rows.Count) - 1
 
                 For y = 0 To Ds1.Tables("dinero").Rows.Count - 1
                     denom = Ds1.Tables("dinero").Rows(y).Item("denom")
@@ -378,8 +374,6 @@ Public Class cajai
 
         Dim fontitulo As Font = New Font("arial", 6, FontStyle.Regular)
         Dim FuenteNegrita As Font = New Font("arial", 8, FontStyle.Bold)
-        Dim formato As StringFormat = New StringFormat
-        formato.Alignment = StringAlignment.Far
 
 
 

@@ -45,7 +45,6 @@ Public Class ccaja
             Dim comando2 As New SQLiteCommand
             Dim adaptador2 As New SQLiteDataAdapter
             Dim dsdatos2 As New DataSet
-            Dim idx2 As Integer
 
             consulta2 = "SELECT * FROM scaja WHERE fecha = @fecha"
             comando2 = New SQLiteCommand(consulta2, Form1.conexion)
@@ -60,7 +59,6 @@ Public Class ccaja
                 dsdatos2 = New DataSet
                 adaptador2.Fill(dsdatos2, "scaja")
 
-                idx2 = dsdatos2.Tables("scaja").Rows.Count - 1
                 For x = 0 To dsdatos2.Tables("scaja").Rows.Count - 1
                     scaja = dsdatos2.Tables("scaja").Rows(x).Item("cant")
                     ' tscaja starts at zero only because the form instance is new; Load does not
@@ -83,7 +81,6 @@ Public Class ccaja
             Dim comando3 As New SQLiteCommand
             Dim adaptador3 As New SQLiteDataAdapter
             Dim dsdatos3 As New DataSet
-            Dim idx3 As Integer
 
             consulta3 = "SELECT * FROM venta WHERE fecha = @fecha"
             comando3 = New SQLiteCommand(consulta3, Form1.conexion)
@@ -96,7 +93,6 @@ Public Class ccaja
                 dsdatos3 = New DataSet
                 adaptador3.Fill(dsdatos3, "venta")
 
-                idx3 = dsdatos3.Tables("venta").Rows.Count - 1
                 For a = 0 To dsdatos3.Tables("venta").Rows.Count - 1
                     tventa = dsdatos3.Tables("venta").Rows(a).Item("total")
                     totalv = totalv + tventa
@@ -354,8 +350,6 @@ Public Class ccaja
 
         Dim Letra As New Font("arial", 6, FontStyle.Regular)
         Dim Letra2 As New Font("arial", 8, FontStyle.Bold)
-        Dim DerechaSF As New StringFormat
-        DerechaSF.Alignment = StringAlignment.Far
 
         e.Graphics.DrawString("Cierre De Caja ", Letra2, Brushes.Black, 100, 1)
 

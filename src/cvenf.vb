@@ -51,13 +51,11 @@ Public Class cvenf
         Dim dr As SQLiteDataReader
         Dim da As New SQLiteDataAdapter
         Dim dataset As New DataSet
-        Dim consulta, sq1 As String
-        Dim I As Integer
+        Dim consulta As String
         Dim drx As DataRow
 
 
-        sq1 = "SELECT * FROM venta WHERE fecha BETWEEN @fecha1 AND @fecha2 ORDER BY fidv"
-        consulta = sq1
+        consulta = "SELECT * FROM venta WHERE fecha BETWEEN @fecha1 AND @fecha2 ORDER BY fidv"
         comando = New SQLiteCommand(consulta, Form1.conexion)
         comando.Parameters.AddWithValue("@fecha1", mfecha)
         comando.Parameters.AddWithValue("@fecha2", mfecha2)
@@ -71,7 +69,6 @@ Public Class cvenf
             da.SelectCommand.Parameters.AddWithValue("@fecha1", mfecha)
             da.SelectCommand.Parameters.AddWithValue("@fecha2", mfecha2)
             da.Fill(dataset, "venta")
-            I = dataset.Tables("venta").Rows.Count - 1
             Dim mrf As Integer = 0
             For mrf = 0 To dataset.Tables("venta").Rows.Count - 1
                 fidv = dataset.Tables("venta").Rows(mrf)("fidv")

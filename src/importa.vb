@@ -1,7 +1,6 @@
 Imports System.Data.SQLite
 Public Class importa
     Dim conbpd As String
-    Dim seleccionpd As String
     Dim combpd As New SQLiteCommand
     Dim adapbpd As New SQLiteDataAdapter
     Dim regbpd As New DataSet
@@ -15,7 +14,7 @@ Public Class importa
         osheet = obook.Worksheets(1) ' inserta una hoja nueva
         'se le da formato de texto a la columna del codigo, si no toma como numero
         'convirtiendon los ceros a la izquierda en doble 00
-        obook.Sheets("Hoja1").range("a2:a" & CInt(r)).numberformat = "@"
+        obook.Sheets("Hoja1").range("a2:a" & r).numberformat = "@"
         ' ingresando los encabezados
         For i As Integer = 0 To DataGridView1.Columns.Count - 1
             osheet.Cells(1, i + 1).value = DataGridView1.Columns(i).HeaderText
@@ -150,8 +149,6 @@ Public Class importa
             'Prueba si existe 
             Dim strsql1 As String
             Dim comandosqlite1 As New SQLiteCommand
-            Dim adaptadorsqlite1 As New SQLiteDataAdapter
-            Dim dtssqlite1 As New DataSet
             strsql1 = "SELECT * FROM prod WHERE idprod = @idprod"
             comandosqlite1 = New SQLiteCommand(strsql1, Form1.conexion)
             comandosqlite1.Parameters.AddWithValue("@idprod", midprod)

@@ -75,7 +75,7 @@ Public Class scaja
             comando.Parameters.AddWithValue("@motivo", TextBox3.Text)
             comando.Parameters.AddWithValue("@ref", TextBox4.Text)
             comando.Parameters.AddWithValue("@cant", TextBox5.Text)
-            comando.Parameters.AddWithValue("@idemp", CStr(Form1.midemp))
+            comando.Parameters.AddWithValue("@idemp", Form1.midemp)
             comando.CommandType = CommandType.Text
             comando.ExecuteNonQuery()
             MsgBox("Se Guardo Exitosamente", vbInformation, "Mensaje del Sistema")
