@@ -113,7 +113,7 @@ Public Class InventoryWriteOffQueryForm
 
                 Dim registrosprod As DataRow
                 ' The table and column names must match the dataset and the names passed to the
-                ' report at 381-383.
+                ' report in Button2_Click.
                 registrosprod = ds.Tables("consulta").NewRow
                 registrosprod("fidbi") = fidbi
                 registrosprod("fecha") = fecha
@@ -162,12 +162,12 @@ Public Class InventoryWriteOffQueryForm
         Dim mreportfechas As New Microsoft.Reporting.WinForms.ReportDataSource("fechas", ds.Tables("fechas"))
         Dim mreportes As New InventoryWriteOffReport
 
-        Dim activa As String = DateTime.Now.ToShortDateString
+        Dim fechahoy As String = DateTime.Now.ToShortDateString
         ' Slashes are replaced because the display name becomes the default file name when
         ' exporting.
-        Dim mactiva As String = Replace(activa, "/", "_")
+        Dim fechanombre As String = Replace(fechahoy, "/", "_")
 
-        Dim nombre As String = "CONSULTA BAJAS DE INVENTARIO " & mactiva
+        Dim nombre As String = "CONSULTA BAJAS DE INVENTARIO " & fechanombre
 
         mreportes.ReportViewer1.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
         mreportes.ReportViewer1.LocalReport.EnableExternalImages = True

@@ -51,20 +51,20 @@ Public Class ShortageForm
         ' These names must match the dataset names in the report definition.
         Dim sd As ReportDataSource = New ReportDataSource("consulta", ds.Tables("consulta"))
         Dim sd1 As ReportDataSource = New ReportDataSource("logotipo", ds.Tables("logotipo"))
-        Dim bsam As New MissingProductsReport()
+        Dim reporte As New MissingProductsReport()
         Dim timbre As String
-        Dim fechaakformato As String
-        fechaakformato = System.DateTime.Now.ToShortDateString
+        Dim fechahoy As String
+        fechahoy = System.DateTime.Now.ToShortDateString
         ' Slashes become underscores because the display name is offered as the export file name.
-        timbre = "CONSULTA DE FALTANTES " + Replace(fechaakformato, "/", "_")
-        bsam.ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
-        bsam.ReportViewer1.LocalReport.EnableExternalImages = True
-        bsam.ReportViewer1.LocalReport.DataSources.Add(sd)
-        bsam.ReportViewer1.LocalReport.DataSources.Add(sd1)
-        bsam.ReportViewer1.LocalReport.DisplayName = timbre
-        bsam.ReportViewer1.Refresh()
-        bsam.ShowDialog()
-        bsam.Dispose()
+        timbre = "CONSULTA DE FALTANTES " + Replace(fechahoy, "/", "_")
+        reporte.ReportViewer1.SetDisplayMode(DisplayMode.PrintLayout)
+        reporte.ReportViewer1.LocalReport.EnableExternalImages = True
+        reporte.ReportViewer1.LocalReport.DataSources.Add(sd)
+        reporte.ReportViewer1.LocalReport.DataSources.Add(sd1)
+        reporte.ReportViewer1.LocalReport.DisplayName = timbre
+        reporte.ReportViewer1.Refresh()
+        reporte.ShowDialog()
+        reporte.Dispose()
         ' ds keeps the rows added above, so printing is limited to once per form.
         Button1.Enabled = False
     End Sub

@@ -3,16 +3,16 @@ Imports System.Data.SQLite
 Public Class aarticulos
     Private Sub TextBox1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox1.Validating
         Dim consulta As String
-        Dim da As New SQLiteCommand
+        Dim comando As New SQLiteCommand
         Dim datos As New SQLiteDataAdapter
         Dim ds As New DataSet
         ' Focus leaving an empty box (Salir, Nuevo) looks nothing up.
         If TextBox1.Text = "" Then Return
         ' idprod is text, so an id such as 0075 is looked up and kept with its zeros.
         consulta = "SELECT * FROM prod WHERE idprod = @idprod"
-        da = New SQLiteCommand(consulta, Form1.conexion)
-        da.Parameters.AddWithValue("@idprod", TextBox1.Text)
-        datos = New SQLiteDataAdapter(da)
+        comando = New SQLiteCommand(consulta, Form1.conexion)
+        comando.Parameters.AddWithValue("@idprod", TextBox1.Text)
+        datos = New SQLiteDataAdapter(comando)
         ds = New DataSet
         datos.Fill(ds, "prod")
         TextBox1.Enabled = False
@@ -95,21 +95,21 @@ Public Class aarticulos
             numprod = 1
         End If
         Try
-            Dim cnn As New SQLiteCommand("INSERT INTO prod (nprod,idprod,descr,clase,precio,existencia,eximinim,eximaxim,unidad,imp,civa)VALUES(@nprod,@idprod,@descr,@clase,@precio,@existencia,@eximinim,@eximaxim,@unidad,@imp,@civa)", Form1.conexion)
-            cnn.Parameters.AddWithValue("@nprod", numprod)
-            cnn.Parameters.AddWithValue("@idprod", TextBox1.Text)
-            cnn.Parameters.AddWithValue("@descr", TextBox2.Text)
-            cnn.Parameters.AddWithValue("@clase", TextBox3.Text)
+            Dim comando As New SQLiteCommand("INSERT INTO prod (nprod,idprod,descr,clase,precio,existencia,eximinim,eximaxim,unidad,imp,civa)VALUES(@nprod,@idprod,@descr,@clase,@precio,@existencia,@eximinim,@eximaxim,@unidad,@imp,@civa)", Form1.conexion)
+            comando.Parameters.AddWithValue("@nprod", numprod)
+            comando.Parameters.AddWithValue("@idprod", TextBox1.Text)
+            comando.Parameters.AddWithValue("@descr", TextBox2.Text)
+            comando.Parameters.AddWithValue("@clase", TextBox3.Text)
             ' A number box left empty or holding text throws here, and the catch reports it.
-            cnn.Parameters.AddWithValue("@precio", CDec(TextBox4.Text))
-            cnn.Parameters.AddWithValue("@existencia", CDec(TextBox6.Text))
-            cnn.Parameters.AddWithValue("@eximinim", CDec(TextBox5.Text))
-            cnn.Parameters.AddWithValue("@eximaxim", CDec(TextBox7.Text))
-            cnn.Parameters.AddWithValue("@unidad", TextBox8.Text)
-            cnn.Parameters.AddWithValue("@imp", CInt(TextBox9.Text))
-            cnn.Parameters.AddWithValue("@civa", ComboBox1.Text)
-            cnn.CommandType = CommandType.Text
-            cnn.ExecuteNonQuery()
+            comando.Parameters.AddWithValue("@precio", CDec(TextBox4.Text))
+            comando.Parameters.AddWithValue("@existencia", CDec(TextBox6.Text))
+            comando.Parameters.AddWithValue("@eximinim", CDec(TextBox5.Text))
+            comando.Parameters.AddWithValue("@eximaxim", CDec(TextBox7.Text))
+            comando.Parameters.AddWithValue("@unidad", TextBox8.Text)
+            comando.Parameters.AddWithValue("@imp", CInt(TextBox9.Text))
+            comando.Parameters.AddWithValue("@civa", ComboBox1.Text)
+            comando.CommandType = CommandType.Text
+            comando.ExecuteNonQuery()
             MsgBox("Se Guardo Exitosamente", vbInformation, "Mensaje del Sistema")
             reiniciar()
         Catch ex As Exception

@@ -13,18 +13,18 @@ Public Class aempleado
     ''' </summary>
     Private Sub TextBox2_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox2.Validating
         Dim consulta As String
-        Dim da As New SQLiteCommand
+        Dim comando As New SQLiteCommand
         Dim datos As New SQLiteDataAdapter
         Dim ds As New DataSet
         If TextBox2.Text = "" Or Not TextBox2.Enabled Then Exit Sub
         consulta = "SELECT * FROM empleados WHERE idemp = @idemp "
-        da = New SQLiteCommand(consulta, Form1.conexion)
-        da.Parameters.AddWithValue("@idemp", TextBox2.Text)
+        comando = New SQLiteCommand(consulta, Form1.conexion)
+        comando.Parameters.AddWithValue("@idemp", TextBox2.Text)
         Dim lector As SQLiteDataReader
-        lector = da.ExecuteReader()
+        lector = comando.ExecuteReader()
         If lector.Read() Then
             lector.Close()
-            datos = New SQLiteDataAdapter(da)
+            datos = New SQLiteDataAdapter(comando)
             ds = New DataSet
             datos.Fill(ds, "empleados")
             Dim cuentas As Integer
@@ -75,14 +75,14 @@ Public Class aempleado
         End If
         TextBox1.Text = cod
         Try
-            Dim cnn As New SQLiteCommand("INSERT INTO empleados (nempleado,idemp,contra,nombre,permiso)VALUES(@nempleado,@idemp,@contra,@nombre,@permiso)", Form1.conexion)
-            cnn.Parameters.AddWithValue("@nempleado", cod)
-            cnn.Parameters.AddWithValue("@idemp", TextBox2.Text)
-            cnn.Parameters.AddWithValue("@contra", seguridad.Cifrar(TextBox3.Text))
-            cnn.Parameters.AddWithValue("@nombre", TextBox4.Text)
-            cnn.Parameters.AddWithValue("@permiso", ComboBox1.Text)
-            cnn.CommandType = CommandType.Text
-            cnn.ExecuteNonQuery()
+            Dim comando As New SQLiteCommand("INSERT INTO empleados (nempleado,idemp,contra,nombre,permiso)VALUES(@nempleado,@idemp,@contra,@nombre,@permiso)", Form1.conexion)
+            comando.Parameters.AddWithValue("@nempleado", cod)
+            comando.Parameters.AddWithValue("@idemp", TextBox2.Text)
+            comando.Parameters.AddWithValue("@contra", seguridad.Cifrar(TextBox3.Text))
+            comando.Parameters.AddWithValue("@nombre", TextBox4.Text)
+            comando.Parameters.AddWithValue("@permiso", ComboBox1.Text)
+            comando.CommandType = CommandType.Text
+            comando.ExecuteNonQuery()
             MsgBox("Se Guardo Exitosamente", vbInformation, "Mensaje del Sistema")
             Limpiar()
         Catch ex As Exception

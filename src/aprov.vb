@@ -3,7 +3,7 @@ Imports System.Data.SQLite
 Public Class aprov
     Private Sub TextBox1_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox1.Validating
         Dim consulta As String
-        Dim da As New SQLiteCommand
+        Dim comando As New SQLiteCommand
         Dim datos As New SQLiteDataAdapter
         Dim ds As New DataSet
         ' Only when Form1.msw is 1 is the number taken from Form1.mnprov and looked up. Any other
@@ -14,15 +14,15 @@ Public Class aprov
         If Form1.msw = 1 Then
             TextBox1.Text = Form1.mnprov
             consulta = "SELECT * FROM prov WHERE fidp = @fidp "
-            da = New SQLiteCommand(consulta, Form1.conexion)
-            da.Parameters.AddWithValue("@fidp", TextBox1.Text)
+            comando = New SQLiteCommand(consulta, Form1.conexion)
+            comando.Parameters.AddWithValue("@fidp", TextBox1.Text)
             Dim lector As SQLiteDataReader
-            lector = da.ExecuteReader()
+            lector = comando.ExecuteReader()
             ' The reader only tests whether a match exists. It is closed before the adapter runs
             ' the same command again to fill the table.
             If lector.Read() Then
                 lector.Close()
-                datos = New SQLiteDataAdapter(da)
+                datos = New SQLiteDataAdapter(comando)
                 ds = New DataSet
                 datos.Fill(ds, "prov")
                 Dim cuentas As Integer
@@ -86,16 +86,16 @@ Public Class aprov
             TextBox1.Text = cod
         End If
         Try
-            Dim cnn As New SQLiteCommand("INSERT INTO prov (fidp,nombre,tel,contac,area)VALUES(@fidp,@nombre,@tel,@contac,@area)", Form1.conexion)
+            Dim comando As New SQLiteCommand("INSERT INTO prov (fidp,nombre,tel,contac,area)VALUES(@fidp,@nombre,@tel,@contac,@area)", Form1.conexion)
             ' The number is sent as text, the same way the lookup, update and delete pass
             ' TextBox1.Text.
-            cnn.Parameters.AddWithValue("@fidp", CStr(cod))
-            cnn.Parameters.AddWithValue("@nombre", TextBox2.Text)
-            cnn.Parameters.AddWithValue("@tel", TextBox3.Text)
-            cnn.Parameters.AddWithValue("@contac", TextBox4.Text)
-            cnn.Parameters.AddWithValue("@area", TextBox5.Text)
-            cnn.CommandType = CommandType.Text
-            cnn.ExecuteNonQuery()
+            comando.Parameters.AddWithValue("@fidp", CStr(cod))
+            comando.Parameters.AddWithValue("@nombre", TextBox2.Text)
+            comando.Parameters.AddWithValue("@tel", TextBox3.Text)
+            comando.Parameters.AddWithValue("@contac", TextBox4.Text)
+            comando.Parameters.AddWithValue("@area", TextBox5.Text)
+            comando.CommandType = CommandType.Text
+            comando.ExecuteNonQuery()
             MsgBox("Se Guardo Exitosamente", vbInformation, "Mensaje del Sistema")
             TextBox1.Enabled = False
             TextBox2.Enabled = False

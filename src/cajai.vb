@@ -166,17 +166,17 @@ Public Class cajai
         Dim query1 As String
         Dim Da1 = New SQLiteDataAdapter
         Dim Ds1 As New DataSet
-        Dim Ddde As Integer
+        Dim regcont As Integer
         Dim nid As Integer
 
         query1 = "select * from caja"
         Da1 = New SQLiteDataAdapter(query1, Form1.conexion)
         Ds1 = New DataSet
         Da1.Fill(Ds1, "caja")
-        Ddde = Ds1.Tables("caja").Rows.Count
+        regcont = Ds1.Tables("caja").Rows.Count
         ' An empty caja table gives a count of 0, which equals Nothing for Integer, so the first
         ' folio is 1. Otherwise the folio is the last returned row's fidc plus 1.
-        If Ddde = Nothing Then
+        If regcont = Nothing Then
             auci = 1
 
         Else

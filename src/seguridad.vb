@@ -84,19 +84,19 @@ Public Class seguridad
 
         registro = comando.ExecuteReader()
 
-        Dim registrosTotales As Integer
+        Dim ultimo As Integer
 
         If registro.Read() Then
             registro.Close()
             adaptador = New SQLiteDataAdapter(comando)
             dataset = New DataSet
             adaptador.Fill(dataset, "empleados")
-            registrosTotales = dataset.Tables("empleados").Rows.Count - 1
+            ultimo = dataset.Tables("empleados").Rows.Count - 1
 
-            Form1.permiso = dataset.Tables("empleados").Rows(registrosTotales).Item("permiso")
-            Form1.mnempleado = dataset.Tables("empleados").Rows(registrosTotales).Item("nempleado")
-            Form1.mnomem = dataset.Tables("empleados").Rows(registrosTotales).Item("nombre")
-            Form1.midemp = dataset.Tables("empleados").Rows(registrosTotales).Item("idemp")
+            Form1.permiso = dataset.Tables("empleados").Rows(ultimo).Item("permiso")
+            Form1.mnempleado = dataset.Tables("empleados").Rows(ultimo).Item("nempleado")
+            Form1.mnomem = dataset.Tables("empleados").Rows(ultimo).Item("nombre")
+            Form1.midemp = dataset.Tables("empleados").Rows(ultimo).Item("idemp")
 
             MsgBox("Iniciando sesion", MsgBoxStyle.Information, "Mensaje Del Sistema")
 
